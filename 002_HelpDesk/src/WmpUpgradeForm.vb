@@ -1,0 +1,30 @@
+Public Class WmpUpgradeForm
+
+    Public Sub New()
+
+        ' この呼び出しは、Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        ' InitializeComponent() 呼び出しの後で初期化を追加します。
+
+    End Sub
+
+    ''' <summary>
+    ''' Answering No returns before the page opens. The message follows only a Process.Start call
+    ''' that did not throw.
+    ''' </summary>
+    Protected Overrides Sub execute()
+        MyBase.execute()
+
+        If MessageBox.Show(ConstValues.Messages.Q_RUN_WMP_UPGRADE, My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) _
+            = System.Windows.Forms.DialogResult.No Then
+            Return
+        End If
+
+        ' アップグレード用ページへ移動
+        Process.Start(My.Settings.IE_EXE, My.Settings.WMP_UPGRADE_URL)
+
+        ' 「Windows Media Player の アップグレードページへ移動しました。」
+        MessageBox.Show(ConstValues.Messages.I_OPEN_WMP_UPGRADE, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+End Class
