@@ -1173,9 +1173,8 @@ Public Class OSCheck
 
     Public ReadOnly Property IsAfterWin7 As Boolean
         Get
-            ' This reads Environment.OSVersion afresh on every call and can throw the same
-            ' ArgumentException as the constructor.
-            If (CInt(getOsTypeEnum(Environment.OSVersion)) >= CInt(OS_TYPE_ENUM.AfterWin7)) Then
+            ' This judges from the OS type detected when the instance was built.
+            If (CInt(_osType) >= CInt(OS_TYPE_ENUM.AfterWin7)) Then
                 Return True
             Else
                 Return False

@@ -63,7 +63,7 @@ Public Class CreateShortcut
 			Return False
 		Finally
 			' Runs on both success and failure, so the shortcut COM object is released either way.
-			If Not newshort Is Nothing Then
+			If Not newshort Is Nothing AndAlso Marshal.IsComObject(newshort) Then
 				Marshal.ReleaseComObject(newshort)
 			End If
 		End Try

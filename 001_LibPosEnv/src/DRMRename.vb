@@ -17,6 +17,8 @@ Public Class DRMRename
 		Else
 			drmDir = DRM_DIR_XP
 		End If
+		' A full path, so that File.Exists and File.Move find the file where it was written.
+		drmDir = IO.Path.GetFullPath(drmDir)
 		' ret(1) declares two elements, at indexes 0 and 1.
 		Dim ret(1) As String
 		ret(0) = IO.Path.Combine(drmDir, DRM_CACHE_DIR)

@@ -13,10 +13,8 @@ Public Class FWAuthorization
 		Const Scope_All_Subnets As Integer = 0
 		Const Enabled_TRUE As Boolean = True
 
-		' GetTypeFromProgID returns Nothing when the ProgID is not registered, and CreateInstance
-		' then throws.
-		Dim progtype As Type = Type.GetTypeFromProgID(FW_AUTH_APP_PROG_ID)
-		Dim appref As NetFwTypeLib.INetFwAuthorizedApplication = CType(Activator.CreateInstance(progtype), NetFwTypeLib.INetFwAuthorizedApplication)
+		' CreateObject throws when the ProgID is not registered.
+		Dim appref As NetFwTypeLib.INetFwAuthorizedApplication = CType(CreateObject(FW_AUTH_APP_PROG_ID), NetFwTypeLib.INetFwAuthorizedApplication)
 		With appref
 			.ProcessImageFileName = path
 			.Name = ruleTitle
@@ -24,8 +22,7 @@ Public Class FWAuthorization
 			.IpVersion = NetFwTypeLib.NET_FW_IP_VERSION_.NET_FW_IP_VERSION_ANY
 			.Enabled = Enabled_TRUE
 		End With
-		Dim fwprogtype As Type = Type.GetTypeFromProgID(FW_MANAGER_PROG_ID)
-		Dim fw As NetFwTypeLib.INetFwMgr = CType(Activator.CreateInstance(fwprogtype), NetFwTypeLib.INetFwMgr)
+		Dim fw As NetFwTypeLib.INetFwMgr = CType(CreateObject(FW_MANAGER_PROG_ID), NetFwTypeLib.INetFwMgr)
 		' The entry is added only to the profile that is current at call time; other profiles are
 		' not touched.
 		fw.LocalPolicy.CurrentProfile.AuthorizedApplications.Add(appref)
@@ -38,8 +35,7 @@ Public Class FWAuthorization
 	''' <returns>既に登録されている場合はTrue。されていない場合はFalse。</returns>
 	Public Function IsAuthorized(ByVal progPath As String) As Boolean
 		Dim ret As Boolean = False
-		Dim fwprogtype As Type = Type.GetTypeFromProgID(FW_MANAGER_PROG_ID)
-		Dim fw As NetFwTypeLib.INetFwMgr = CType(Activator.CreateInstance(fwprogtype), NetFwTypeLib.INetFwMgr)
+		Dim fw As NetFwTypeLib.INetFwMgr = CType(CreateObject(FW_MANAGER_PROG_ID), NetFwTypeLib.INetFwMgr)
 		For Each auth As NetFwTypeLib.INetFwAuthorizedApplication In fw.LocalPolicy.CurrentProfile.AuthorizedApplications
 			' Paths must match exactly, including case. The loop visits every entry even after a
 			' match.

@@ -24,7 +24,7 @@ Public Class RTextManager
         Dim registerFilePath = "C:\Windows\Downloaded Program Files\" & My.Settings.FILE_NAME_RTEXT_OCX
         My.Computer.FileSystem.CopyFile(insHtmlFilePath, registerFilePath, True)
         Dim proc As Process
-        proc = System.Diagnostics.Process.Start("Regsvr32.exe ", """" & registerFilePath & """")
+        proc = System.Diagnostics.Process.Start("Regsvr32.exe", """" & registerFilePath & """")
         ' Waits at most 10 × 1000 = 10000 ms, then returns even if Regsvr32 is still running. The
         ' exit code is not read.
         proc.WaitForExit(LIMIT_WAIT_SECOND * 1000)
@@ -81,7 +81,7 @@ Public Class RTextManager
                     ' A desktop.ini in the application folder is copied back by Finally on every
                     ' call, even when none was moved during this call.
                     My.Computer.FileSystem.CopyFile(dltpathFilename, My.Application.Info.DirectoryPath & "\desktop.ini", True)
-                    My.Computer.FileSystem.DeleteFile(dltpathFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    My.Computer.FileSystem.DeleteFile(dltpathFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
                 End If
 
                 ' Unregistering must happen before the delete, because Regsvr32 loads the file to
@@ -89,7 +89,7 @@ Public Class RTextManager
                 Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start("Regsvr32.exe", "/u /s """ & tpathFilename & """")
                 proc.WaitForExit(LIMIT_WAIT_SECOND * 1000)
 
-                My.Computer.FileSystem.DeleteFile(tpathFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                My.Computer.FileSystem.DeleteFile(tpathFilename, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
             End If
         Catch ex As Exception
             ' Rethrows with the original stack. Finally still restores desktop.ini first.

@@ -1,0 +1,95 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Presents a Windows version to LibPosEnv through Mono's private Environment.os, only while a check
+''' object is built (Windows Forms breaks if it stays set), as the start does.
+''' </summary>
+Friend Module TestSupport
+
+    Private ReadOnly OsField As FieldInfo = GetType(Environment).GetField("os", BindingFlags.Static Or BindingFlags.NonPublic)
+
+    Friend Function AsWindows(Of T)(ByVal platform As PlatformID, ByVal version As Version, ByVal build As Func(Of T)) As T
+        OsField.SetValue(Nothing, New OperatingSystem(platform, version))
+        Try
+            Return build()
+        Finally
+            OsField.SetValue(Nothing, Nothing)
+        End Try
+    End Function
+
+    ''' <summary>The shared EnvInfo, first built under Windows 7 as the start builds it.</summary>
+    Friend Function Env() As EnvInfo
+        Return AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601), Function() EnvInfo.Instance)
+    End Function
+
+End Module
+
+''' <summary>
+''' Saves registry keys (full paths) with their values and subkeys, and puts them back as they
+''' were, or removes them if they were absent, on Dispose.
+''' </summary>
+Friend Class RegistryGuard
+    Implements IDisposable
+
+    Private Class Snapshot
+        Public ReadOnly Values As New List(Of Tuple(Of String, Object, RegistryValueKind))
+        Public ReadOnly SubKeys As New Dictionary(Of String, Snapshot)
+    End Class
+
+    Private ReadOnly _saved As New Dictionary(Of String, Snapshot)
+
+    Public Sub New(ByVal ParamArray keys() As String)
+        For Each k As String In keys
+            Using key As RegistryKey = hive(k).OpenSubKey(subPath(k))
+                _saved(k) = If(key Is Nothing, Nothing, save(key))
+            End Using
+        Next
+    End Sub
+
+    Private Shared Function hive(ByVal fullPath As String) As RegistryKey
+        If fullPath.StartsWith("HKEY_LOCAL_MACHINE\") Then Return Registry.LocalMachine
+        If fullPath.StartsWith("HKEY_CLASSES_ROOT\") Then Return Registry.ClassesRoot
+        Return Registry.CurrentUser
+    End Function
+
+    Private Shared Function subPath(ByVal fullPath As String) As String
+        Return fullPath.Substring(fullPath.IndexOf("\"c) + 1).TrimEnd("\"c)
+    End Function
+
+    Private Shared Function save(ByVal key As RegistryKey) As Snapshot
+        Dim s As New Snapshot
+        For Each n As String In key.GetValueNames()
+            s.Values.Add(Tuple.Create(n, key.GetValue(n), key.GetValueKind(n)))
+        Next
+        For Each n As String In key.GetSubKeyNames()
+            Using subKey As RegistryKey = key.OpenSubKey(n)
+                s.SubKeys(n) = save(subKey)
+            End Using
+        Next
+        Return s
+    End Function
+
+    Private Shared Sub restore(ByVal key As RegistryKey, ByVal s As Snapshot)
+        For Each v In s.Values
+            key.SetValue(v.Item1, v.Item2, v.Item3)
+        Next
+        For Each pair In s.SubKeys
+            Using subKey As RegistryKey = key.CreateSubKey(pair.Key)
+                restore(subKey, pair.Value)
+            End Using
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each pair In _saved
+            hive(pair.Key).DeleteSubKeyTree(subPath(pair.Key), False)
+            If pair.Value IsNot Nothing Then
+                Using key As RegistryKey = hive(pair.Key).CreateSubKey(subPath(pair.Key))
+                    restore(key, pair.Value)
+                End Using
+            End If
+        Next
+    End Sub
+End Class
