@@ -19,6 +19,17 @@ Friend Module TestSupport
         End Try
     End Function
 
+    Sub Main()
+    End Sub
+
+    ''' <summary>
+    ''' Makes this test assembly the entry assembly, whose path HelpDesk gives the firewall, as
+    ''' HelpDesk.exe is when started.
+    ''' </summary>
+    Friend Sub BecomeEntryAssembly()
+        If Assembly.GetEntryAssembly() Is Nothing Then AppDomain.CurrentDomain.ExecuteAssembly(GetType(TestSupport).Assembly.Location)
+    End Sub
+
     ''' <summary>The shared EnvInfo, first built under Windows 7 as the start builds it.</summary>
     Friend Function Env() As EnvInfo
         Return AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601), Function() EnvInfo.Instance)
@@ -27,8 +38,8 @@ Friend Module TestSupport
 End Module
 
 ''' <summary>
-''' Saves registry keys (full paths) with their values and subkeys, and puts them back as they
-''' were, or removes them if they were absent, on Dispose.
+''' Saves registry keys (full paths) with their values and subkeys and removes them, so a test starts
+''' from keys that are absent; on Dispose puts them back as they were.
 ''' </summary>
 Friend Class RegistryGuard
     Implements IDisposable
@@ -45,6 +56,19 @@ Friend Class RegistryGuard
             Using key As RegistryKey = hive(k).OpenSubKey(subPath(k))
                 _saved(k) = If(key Is Nothing, Nothing, save(key))
             End Using
+            delete(k)
+        Next
+    End Sub
+
+    Private Shared Sub delete(ByVal fullPath As String)
+        hive(fullPath).DeleteSubKeyTree(subPath(fullPath), False)
+        ' Mono keeps each opened key by its folder, and a key opened by a path ending in "\"
+        ' stays there after its tree is deleted: drop the folders under the deleted key.
+        Dim handlerType As Type = GetType(Registry).Assembly.GetType("Microsoft.Win32.KeyHandler")
+        Dim cache As Hashtable = handlerType.GetField("dir_to_handler", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim under As String = "/" & subPath(fullPath).Replace("\"c, "/"c).ToLowerInvariant()
+        For Each dir As String In cache.Keys.Cast(Of String)().Where(Function(d) d.ToLowerInvariant().Contains(under)).ToArray()
+            handlerType.GetMethod("Drop", {GetType(String)}).Invoke(Nothing, {dir})
         Next
     End Sub
 
@@ -84,7 +108,7 @@ Friend Class RegistryGuard
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each pair In _saved
-            hive(pair.Key).DeleteSubKeyTree(subPath(pair.Key), False)
+            delete(pair.Key)
             If pair.Value IsNot Nothing Then
                 Using key As RegistryKey = hive(pair.Key).CreateSubKey(subPath(pair.Key))
                     restore(key, pair.Value)

@@ -7,7 +7,7 @@ Imports LibPosEnv.OSCheck.OS_TYPE_ENUM
 Public Class MainForm
 
     ' 要求OSバージョン定数を定義
-    Public Const REQUIRED_OS_VERSION As OS_TYPE_ENUM = Windows7
+    Public Const REQUIRED_OS_VERSION As OS_TYPE_ENUM = AfterWin7
     ' 総合的に判断した段階でNGがあった場合True
     Private _isResultOK As Boolean
     ''' <summary>
@@ -62,7 +62,7 @@ Public Class MainForm
                     .ForeColor = Color.Red
                     ' 要求OSタイプが未定義の場合、WindowsXPより前であるため
                     '  下の方は比較してはいけない!
-                    If (WindowsXP <= EnvInfo.Instance.OS.OsType) Then
+                    If (WinXP <= EnvInfo.Instance.OS.OsType) Then
                         Me.osDetailLabel.Text = ConstValues.StringLiterals.DETAIL_OS_NG_XP
                     Else
                         Me.osDetailLabel.Text = ConstValues.StringLiterals.DETAIL_OS_NG_NOT_XP

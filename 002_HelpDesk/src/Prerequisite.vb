@@ -87,7 +87,7 @@ Public Class Prerequisite
         ' The message is shown only when SetProtectModeOn returns True.
         chkProtectMode = libProtectMode.SetProtectModeOn()
         If chkProtectMode Then
-            MessageBox.Show(I_PROTECT_MODE_IMPLEMENTED, _
+            MessageBox.Show(ConstValues.Messages.I_PROTECT_MODE_IMPLEMENTED, _
                             My.Application.Info.Title, _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Information)

@@ -1,0 +1,94 @@
+Imports System.Reflection
+
+''' <summary>
+''' The program's own windows and data, as the start (WindowsHost) joins them.
+''' </summary>
+Public Class HelpDeskTests
+
+    Private Shared ReadOnly WindowsKeys As String() = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt")).
+        Select(Function(l) l.Split(ControlChars.Tab)(0)).Concat({
+            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings",
+            "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer",
+            "HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer",
+            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Ext",
+            "HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List"}).Distinct().ToArray()
+
+    Private Shared Sub checkEnv(ByVal form As MainForm)
+        GetType(MainForm).GetMethod("checkEnv", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
+    End Sub
+
+    <Fact>
+    Public Sub TheSummaryTurnsOkOnceTheBasicAndCommonSettingsAreDone()
+        Using New RegistryGuard(WindowsKeys)
+            BecomeEntryAssembly()
+            Call New WindowsHost.Windows7().Prepare(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt"))
+            ' Without the protected mode value SetEnv shows no message box.
+            Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", True).DeleteValue("2500")
+            Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+            Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs/bin") & ":" & oldPath)
+            Try
+                Using form As New MainForm()
+                    checkEnv(form)
+                    Assert.True(form.IsOsOK)
+                    Assert.True(form.IsMemoryOK)
+                    Assert.True(form.IsHddOK)
+                    Assert.True(form.IsIeOK)
+                    Assert.False(form.IsResultOK)
+
+                    Dim prereq As New Prerequisite()
+                    prereq.SetEnv()
+                    checkEnv(form)
+                    Assert.False(form.IsResultOK)
+
+                    prereq.SetCommonEnv()
+                    checkEnv(form)
+                    Assert.True(form.IsResultOK)
+                End Using
+            Finally
+                Environment.SetEnvironmentVariable("PATH", oldPath)
+                If Directory.Exists("C:") Then Directory.Delete("C:", True)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VersionFormShowsTheRunningProgramsTitleAndVersion()
+        Dim helpDesk As Assembly = GetType(MainForm).Assembly
+        Assert.Equal("ユーザサポートツール", helpDesk.GetCustomAttribute(Of AssemblyTitleAttribute)().Title)
+        Assert.Equal(New Version(1, 9, 0, 0), helpDesk.GetName().Version)
+
+        ' Here the running program is this test assembly.
+        BecomeEntryAssembly()
+        Using form As New VersionForm()
+            Dim texts = form.Controls.OfType(Of Label)().Select(Function(c) c.Text).ToArray()
+            Assert.Equal({"Tests", "ver1.0"}, texts)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WhatIsThisFormShowsTheTermAndItsDescriptionReadOnly()
+        Using form As New WhatIsThisForm("DRMとは？", "デジタル著作権管理の説明")
+            Assert.Equal("DRMとは？", form.Text)
+            Dim box As TextBox = form.Controls.OfType(Of TextBox)().Single()
+            Assert.Equal("デジタル著作権管理の説明", box.Text)
+            Assert.True(box.ReadOnly)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScenariosReadsAListAndFindsAScenariosStepsInOrder()
+        Dim ds As New Scenarios()
+        ds.ReadXml(New StringReader(
+            "<Scenarios>" &
+            "<ItemsTable><ID>1</ID><Description>一</Description></ItemsTable>" &
+            "<ItemsTable><ID>2</ID><Description>二</Description></ItemsTable>" &
+            "<StepsTable><ID>2</ID><FormName>B</FormName></StepsTable>" &
+            "<StepsTable><ID>1</ID><FormName>X</FormName></StepsTable>" &
+            "<StepsTable><ID>2</ID><FormName>A</FormName></StepsTable>" &
+            "</Scenarios>"))
+        Assert.Equal("二", ds.ItemsTable.FindByID(2).Description)
+        Dim steps = ds.StepsTable.Select("ID = 2").Cast(Of Scenarios.StepsTableRow)().Select(Function(r) r.FormName)
+        Assert.Equal({"B", "A"}, steps)
+    End Sub
+
+End Class
