@@ -5,6 +5,11 @@ Imports System.Reflection
 ''' </summary>
 Public Class HelpDeskTests
 
+    ' HelpDesk reads its settings and My.Application.Info from the entry assembly, as in the program.
+    Public Sub New()
+        BecomeEntryAssembly()
+    End Sub
+
     Private Shared ReadOnly WindowsKeys As String() = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt")).
         Select(Function(l) l.Split(ControlChars.Tab)(0)).Concat({
             "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings",
@@ -20,7 +25,6 @@ Public Class HelpDeskTests
     <Fact>
     Public Sub TheSummaryTurnsOkOnceTheBasicAndCommonSettingsAreDone()
         Using New RegistryGuard(WindowsKeys)
-            BecomeEntryAssembly()
             Call New WindowsHost.Windows7().Prepare(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt"))
             ' Without the protected mode value SetEnv shows no message box.
             Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", True).DeleteValue("2500")
@@ -58,7 +62,6 @@ Public Class HelpDeskTests
         Assert.Equal(New Version(1, 9, 0, 0), helpDesk.GetName().Version)
 
         ' Here the running program is this test assembly.
-        BecomeEntryAssembly()
         Using form As New VersionForm()
             Dim texts = form.Controls.OfType(Of Label)().Select(Function(c) c.Text).ToArray()
             Assert.Equal({"Tests", "ver1.0"}, texts)

@@ -30,6 +30,26 @@ Friend Module TestSupport
         If Assembly.GetEntryAssembly() Is Nothing Then AppDomain.CurrentDomain.ExecuteAssembly(GetType(TestSupport).Assembly.Location)
     End Sub
 
+    ''' <summary>
+    ''' Runs action, answering each message box it shows with Yes, or else OK, and returns their texts.
+    ''' </summary>
+    Friend Function AnsweringMessageBoxes(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToArray()
+                        texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
+                        Dim buttons As Button() = box.GetType().GetField("buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)
+                        buttons.Where(Function(b) b IsNot Nothing).OrderBy(Function(b) If(b.DialogResult = DialogResult.Yes, 0, 1)).First().PerformClick()
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
     ''' <summary>The shared EnvInfo, first built under Windows 7 as the start builds it.</summary>
     Friend Function Env() As EnvInfo
         Return AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601), Function() EnvInfo.Instance)

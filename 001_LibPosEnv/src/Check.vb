@@ -134,9 +134,9 @@ Public Class WmpAssociation
         Dim regKey As String
         regKey = My.Settings.REG_CLIENT_MEDIA
 
-        ' A Nothing value name writes the key's default value, which is the value
+        ' An empty value name writes the key's default value, which is the value
         ' getClientsMediaDefault reads.
-        Microsoft.Win32.Registry.SetValue(regKey, Nothing, _
+        Microsoft.Win32.Registry.SetValue(regKey, "", _
                                           CObj(app), RegistryValueKind.String)
     End Sub
 
@@ -593,6 +593,33 @@ Public Class WmpAssociation
 
         outStatusStr = outStatusStr _
             & iifoStr
+        Return result
+    End Function
+
+    ''' <summary>
+    ''' WMP初期設定(GetStatusが確認する設定を行う)
+    ''' </summary>
+    ''' <param name="outStatusStr"></param>
+    ''' <returns>全ての設定ができた場合にTrue</returns>
+    ''' <remarks></remarks>
+    Public Function SetWmpAssociation(ByRef outStatusStr As String) As Boolean
+        If (Not isInstalled()) Then
+            outStatusStr = outStatusStr _
+                & "Windows Media Playerのシステム情報が取得できません(インストールされていない可能性があります)。" _
+                & System.Environment.NewLine
+            Return False
+        End If
+
+        setAccessEnable()
+        Dim result As Boolean = setFileAssociation(outStatusStr)
+        result = setProtocolAssociation(outStatusStr) And result
+        setClientsMediaDefault(WMP_NAME)
+
+        If (result) Then
+            outStatusStr = outStatusStr _
+                & "Windows Media Playerを既定のプログラムに設定しました。" _
+                & System.Environment.NewLine
+        End If
         Return result
     End Function
 

@@ -51,7 +51,7 @@ Public Class AllowPopupForm
             _siteList.Add(item)
         Next
 
-        Me.siteListBox.DataSource = _siteList
+        Me.siteListBox.Items.AddRange(_siteList.ToArray())
     End Sub
 #End Region
 End Class

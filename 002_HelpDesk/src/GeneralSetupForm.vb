@@ -52,6 +52,7 @@ Public Class GeneralSetupForm
             Me.Cursor = Cursors.WaitCursor
 
             Call generalSetup()
+            _refreshLatch = True
 
             ' This line is reached whenever generalSetup returns without throwing, whatever the
             ' user answered to the prompts inside it.
@@ -224,7 +225,7 @@ Public Class GeneralSetupForm
         If (adminChk.IsOK) Then
             If (MessageBox.Show(Messages.Q_COMMON_SETTINGS, My.Application.Info.Title, _
                                 MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes) Then
-
+                prereq.SetCommonEnv()
                 MessageBox.Show(Messages.I_COMMON_SETTINGS_DONE, My.Application.Info.Title, _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

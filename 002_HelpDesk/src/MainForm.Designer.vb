@@ -76,6 +76,12 @@ Partial Class MainForm
         Me.genSetMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.normalFuncsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.adminFuncsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.troubleShootMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.tShootListLinkLabel = New System.Windows.Forms.LinkLabel
+        Me.tFAQLinkLabel1 = New System.Windows.Forms.LinkLabel
+        Me.tFAQLinkLabel4 = New System.Windows.Forms.LinkLabel
+        Me.tFAQLinkLabel5 = New System.Windows.Forms.LinkLabel
+        Me.tFAQLinkLabel6 = New System.Windows.Forms.LinkLabel
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
         Me.recheckMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator
@@ -638,7 +644,7 @@ Partial Class MainForm
         '
         'functionMenuItem
         '
-        Me.functionMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.genSetMenuItem, Me.normalFuncsMenuItem, Me.adminFuncsMenuItem, Me.ToolStripMenuItem1, Me.recheckMenuItem, Me.ToolStripMenuItem2, Me.closeMenuItem})
+        Me.functionMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.genSetMenuItem, Me.normalFuncsMenuItem, Me.adminFuncsMenuItem, Me.troubleShootMenuItem, Me.ToolStripMenuItem1, Me.recheckMenuItem, Me.ToolStripMenuItem2, Me.closeMenuItem})
         Me.functionMenuItem.Name = "functionMenuItem"
         Me.functionMenuItem.Size = New System.Drawing.Size(61, 22)
         Me.functionMenuItem.Text = "機能(&F)"
@@ -660,6 +666,12 @@ Partial Class MainForm
         Me.adminFuncsMenuItem.Name = "adminFuncsMenuItem"
         Me.adminFuncsMenuItem.Size = New System.Drawing.Size(262, 22)
         Me.adminFuncsMenuItem.Text = "管理者ユーザだけが使える機能(&A)"
+        '
+        'troubleShootMenuItem
+        '
+        Me.troubleShootMenuItem.Name = "troubleShootMenuItem"
+        Me.troubleShootMenuItem.Size = New System.Drawing.Size(262, 22)
+        Me.troubleShootMenuItem.Text = "トラブルシューティング(&T)"
         '
         'ToolStripMenuItem1
         '
@@ -779,11 +791,61 @@ Partial Class MainForm
         Me.Label7.TabIndex = 23
         Me.Label7.Text = "「機能(F)」→「基本環境設定を行う(I)」から基本環境設定が行えます。"
         '
+        'tShootListLinkLabel
+        '
+        Me.tShootListLinkLabel.AutoSize = True
+        Me.tShootListLinkLabel.Location = New System.Drawing.Point(12, 578)
+        Me.tShootListLinkLabel.Name = "tShootListLinkLabel"
+        Me.tShootListLinkLabel.TabIndex = 9
+        Me.tShootListLinkLabel.TabStop = True
+        Me.tShootListLinkLabel.Text = "トラブルシューティング一覧"
+        '
+        'tFAQLinkLabel1
+        '
+        Me.tFAQLinkLabel1.AutoSize = True
+        Me.tFAQLinkLabel1.Location = New System.Drawing.Point(12, 596)
+        Me.tFAQLinkLabel1.Name = "tFAQLinkLabel1"
+        Me.tFAQLinkLabel1.TabIndex = 10
+        Me.tFAQLinkLabel1.TabStop = True
+        Me.tFAQLinkLabel1.Text = "画面が反応しない"
+        '
+        'tFAQLinkLabel4
+        '
+        Me.tFAQLinkLabel4.AutoSize = True
+        Me.tFAQLinkLabel4.Location = New System.Drawing.Point(12, 614)
+        Me.tFAQLinkLabel4.Name = "tFAQLinkLabel4"
+        Me.tFAQLinkLabel4.TabIndex = 11
+        Me.tFAQLinkLabel4.TabStop = True
+        Me.tFAQLinkLabel4.Text = "画面が真っ白になり、授業を開始できない"
+        '
+        'tFAQLinkLabel5
+        '
+        Me.tFAQLinkLabel5.AutoSize = True
+        Me.tFAQLinkLabel5.Location = New System.Drawing.Point(300, 596)
+        Me.tFAQLinkLabel5.Name = "tFAQLinkLabel5"
+        Me.tFAQLinkLabel5.TabIndex = 12
+        Me.tFAQLinkLabel5.TabStop = True
+        Me.tFAQLinkLabel5.Text = "エラーコードが表示されて、再生できない"
+        '
+        'tFAQLinkLabel6
+        '
+        Me.tFAQLinkLabel6.AutoSize = True
+        Me.tFAQLinkLabel6.Location = New System.Drawing.Point(300, 614)
+        Me.tFAQLinkLabel6.Name = "tFAQLinkLabel6"
+        Me.tFAQLinkLabel6.TabIndex = 13
+        Me.tFAQLinkLabel6.TabStop = True
+        Me.tFAQLinkLabel6.Text = "サンプル動画は視聴できるが、実際の受講ができない"
+        '
         'MainForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(750, 633)
+        Me.Controls.Add(Me.tFAQLinkLabel6)
+        Me.Controls.Add(Me.tFAQLinkLabel5)
+        Me.Controls.Add(Me.tFAQLinkLabel4)
+        Me.Controls.Add(Me.tFAQLinkLabel1)
+        Me.Controls.Add(Me.tShootListLinkLabel)
         Me.Controls.Add(Me.runWUButton)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label3)
@@ -863,6 +925,12 @@ Partial Class MainForm
     Friend WithEvents closeMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents genSetMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents adminFuncsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents troubleShootMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tShootListLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents tFAQLinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents tFAQLinkLabel4 As System.Windows.Forms.LinkLabel
+    Friend WithEvents tFAQLinkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents tFAQLinkLabel6 As System.Windows.Forms.LinkLabel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -189,10 +189,10 @@ Public Class MainForm
     Private Sub checkHDD()
         ' HDD checking
         Me.hddSpaceLabel.Text = EnvInfo.Instance.HDD.GetFreeSpaceStr(My.Settings.HDD_DRIVE_LETTER)
-        ' The drive settings are passed without the megabyte-to-byte conversion used for memory.
+        ' The drive settings are in megabytes, like the memory settings, and are converted to bytes.
         Me.IsHddOK = EnvInfo.Instance.HDD.IsOK(My.Settings.HDD_DRIVE_LETTER, _
-                                                   My.Settings.REQUIRED_HDD_SPACE, _
-                                                   My.Settings.REQUIRED_HDD_SPACE_MARGIN)
+                                                   My.Settings.REQUIRED_HDD_SPACE * 1048576L, _
+                                                   My.Settings.REQUIRED_HDD_SPACE_MARGIN * 1048576L)
     End Sub
 
     Private Sub checkIE()
@@ -402,7 +402,7 @@ Public Class MainForm
     End Sub
 
     ' トラブルシューティングのリストを再読み込み後フォームオープン
-    Private Sub tShootListLinkLabel_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub tShootListLinkLabel_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles tShootListLinkLabel.LinkClicked
         Me.showTroubleShootForm()
     End Sub
 
@@ -460,7 +460,7 @@ Public Class MainForm
     End Sub
 
     ' トラブルシューティングリストの機能別では、トリガーに応じて個別に操作される。
-    Private Sub troubleShootMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub troubleShootMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles troubleShootMenuItem.Click
         Me.showTroubleShootForm()
     End Sub
 
@@ -560,22 +560,22 @@ Public Class MainForm
     '=============================================================
     ' *** 次の部分はよく使われる質問への回答一覧にて使用されていたイベントのコード ***
     ' スタートページバイパスに関するよくある質問FAQへのリンク設定
-    Private Sub tFAQLinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub tFAQLinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles tFAQLinkLabel1.LinkClicked
         FAQListForms.startFAQScenario("01")
     End Sub
 
     ' 音声問題に関するよくある質問FAQへのリンク設定
-    Private Sub tFAQLinkLabel4_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub tFAQLinkLabel4_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles tFAQLinkLabel4.LinkClicked
         FAQListForms.startFAQScenario("FAQScenario2b")
     End Sub
 
     ' ChromeからFamilyIEへブラウザ移行する必要があるかもしれないよくある質問FAQ設定
-    Private Sub tFAQLinkLabel5_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub tFAQLinkLabel5_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles tFAQLinkLabel5.LinkClicked
         FAQListForms.startFAQScenario("FAQScenario5")
     End Sub
 
     ' コンピュータのクラッシュ要因と思われるアプリケーションに関するよくある質問FAQへのリンク設定
-    Private Sub tFAQLinkLabel6_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub tFAQLinkLabel6_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles tFAQLinkLabel6.LinkClicked
         FAQListForms.startFAQScenario("FAQScenario6")
     End Sub
     '=============================================================

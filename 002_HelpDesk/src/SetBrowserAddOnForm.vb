@@ -28,6 +28,6 @@ Public Class SetBrowserAddOnForm
         For Each site As String In LibPosEnv.SetBrowserAddOn.ADDON_LIST
             _siteList.Add(site)
         Next
-        siteListBox.DataSource = _siteList
+        siteListBox.Items.AddRange(_siteList.ToArray())
     End Sub
 End Class

@@ -34,6 +34,6 @@ Public Class SetBrowserCompatibilityForm
             _siteList.Add(site)
         Next
         ' Read-only list; SelectionMode None stops any selection.
-        siteListBox.DataSource = _siteList
+        siteListBox.Items.AddRange(_siteList.ToArray())
     End Sub
 End Class

@@ -41,6 +41,6 @@ Public Class TrustedSitesForm
         For Each strItem As String In My.Settings.TRUSTED_SITES
             _siteList.Add(strItem)
         Next
-        siteListBox.DataSource = _siteList
+        siteListBox.Items.AddRange(_siteList.ToArray())
     End Sub
 End Class
