@@ -28,30 +28,26 @@ Public Class HelpDeskTests
             Call New WindowsHost.Windows7().Prepare(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt"))
             ' Without the protected mode value SetEnv shows no message box.
             Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", True).DeleteValue("2500")
-            Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
-            Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs/bin") & ":" & oldPath)
-            Try
-                Using form As New MainForm()
-                    checkEnv(form)
-                    Assert.True(form.IsOsOK)
-                    Assert.True(form.IsMemoryOK)
-                    Assert.True(form.IsHddOK)
-                    Assert.True(form.IsIeOK)
-                    Assert.False(form.IsResultOK)
+            WithStubPrograms(
+                Sub()
+                    Using form As New MainForm()
+                        checkEnv(form)
+                        Assert.True(form.IsOsOK)
+                        Assert.True(form.IsMemoryOK)
+                        Assert.True(form.IsHddOK)
+                        Assert.True(form.IsIeOK)
+                        Assert.False(form.IsResultOK)
 
-                    Dim prereq As New Prerequisite()
-                    prereq.SetEnv()
-                    checkEnv(form)
-                    Assert.False(form.IsResultOK)
+                        Dim prereq As New Prerequisite()
+                        prereq.SetEnv()
+                        checkEnv(form)
+                        Assert.False(form.IsResultOK)
 
-                    prereq.SetCommonEnv()
-                    checkEnv(form)
-                    Assert.True(form.IsResultOK)
-                End Using
-            Finally
-                Environment.SetEnvironmentVariable("PATH", oldPath)
-                If Directory.Exists("C:") Then Directory.Delete("C:", True)
-            End Try
+                        prereq.SetCommonEnv()
+                        checkEnv(form)
+                        Assert.True(form.IsResultOK)
+                    End Using
+                End Sub)
         End Using
     End Sub
 

@@ -91,19 +91,15 @@ Public Class JoinedPartsTests
                                 "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Ext", "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Internet Settings\ActiveX Cache")
             Env()
             Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", "Flags", 71)
-            Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
-            Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs/bin") & ":" & oldPath)
-            Try
-                Using form As New GeneralSetupForm()
-                    Dim texts As List(Of String) = AnsweringMessageBoxes(Sub() invoke(form, "genSetButton_Click", form, EventArgs.Empty))
-                    Assert.Equal(4, texts.Count)
-                    Assert.Contains("Windowsファイアウォールの例外登録", texts(1))
-                End Using
-                Assert.True(New FWAuthorization().IsAuthorized(Assembly.GetEntryAssembly().Location))
-            Finally
-                Environment.SetEnvironmentVariable("PATH", oldPath)
-                If Directory.Exists("C:") Then Directory.Delete("C:", True)
-            End Try
+            WithStubPrograms(
+                Sub()
+                    Using form As New GeneralSetupForm()
+                        Dim texts As List(Of String) = AnsweringMessageBoxes(Sub() invoke(form, "genSetButton_Click", form, EventArgs.Empty))
+                        Assert.Equal(4, texts.Count)
+                        Assert.Contains("Windowsファイアウォールの例外登録", texts(1))
+                    End Using
+                    Assert.True(New FWAuthorization().IsAuthorized(Assembly.GetEntryAssembly().Location))
+                End Sub)
         End Using
     End Sub
 

@@ -50,6 +50,21 @@ Friend Module TestSupport
         Return texts
     End Function
 
+    ''' <summary>
+    ''' Runs action with the stand-in Windows programs of stubs/bin first on PATH, then removes the
+    ''' C: folder (drive C under MONO_IOMAP) that the program wrote in the working directory.
+    ''' </summary>
+    Friend Sub WithStubPrograms(ByVal action As Action)
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath("../../../../stubs/bin") & ":" & oldPath)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+            If Directory.Exists("C:") Then Directory.Delete("C:", True)
+        End Try
+    End Sub
+
     ''' <summary>The shared EnvInfo, first built under Windows 7 as the start builds it.</summary>
     Friend Function Env() As EnvInfo
         Return AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601), Function() EnvInfo.Instance)
