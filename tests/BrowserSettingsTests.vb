@@ -87,6 +87,8 @@ Public Class BrowserSettingsTests
         Assert.Contains("a.example.jp", text)
 
         Call New AllowPopup().AllowPopupList(_sites)
+        ' Internet Explorer's own two zero bytes: Mono's registry drops an empty value on the next start.
+        Assert.Equal(New Byte() {0, 0}, Registry.GetValue(USER_IE_KEY & "\New Windows\Allow", "b.example.jp", Nothing))
 
         text = "earlier"
         Assert.True(Env().GetPopupAllowedStatus(_sites, text))

@@ -10,14 +10,6 @@ Public Class HelpDeskTests
         BecomeEntryAssembly()
     End Sub
 
-    Private Shared ReadOnly WindowsKeys As String() = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt")).
-        Select(Function(l) l.Split(ControlChars.Tab)(0)).Concat({
-            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings",
-            "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer",
-            "HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer",
-            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Ext",
-            "HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List"}).Distinct().ToArray()
-
     Private Shared Sub checkEnv(ByVal form As MainForm)
         GetType(MainForm).GetMethod("checkEnv", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing)
     End Sub
@@ -25,9 +17,7 @@ Public Class HelpDeskTests
     <Fact>
     Public Sub TheSummaryTurnsOkOnceTheBasicAndCommonSettingsAreDone()
         Using New RegistryGuard(WindowsKeys)
-            Call New WindowsHost.Windows7().Prepare(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt"))
-            ' Without the protected mode value SetEnv shows no message box.
-            Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", True).DeleteValue("2500")
+            OnWindows7()
             WithStubPrograms(
                 Sub()
                     Using form As New MainForm()

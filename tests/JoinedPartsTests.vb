@@ -85,18 +85,17 @@ Public Class JoinedPartsTests
 
     <Fact>
     Public Sub TheGeneralSettingsCommonPartAuthorizesTheProgramInTheFirewall()
-        Const FW_LIST As String = "HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List"
-        Using New RegistryGuard(FW_LIST, "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings",
-                                "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer", "HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer",
-                                "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Ext", "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Internet Settings\ActiveX Cache")
-            Env()
-            Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", "Flags", 71)
+        Using New RegistryGuard(WindowsKeys)
+            OnWindows7()
             WithStubPrograms(
                 Sub()
                     Using form As New GeneralSetupForm()
                         Dim texts As List(Of String) = AnsweringMessageBoxes(Sub() invoke(form, "genSetButton_Click", form, EventArgs.Empty))
                         Assert.Equal(4, texts.Count)
                         Assert.Contains("Windowsファイアウォールの例外登録", texts(1))
+                        For Each name As String In {"trustSitesLabel", "popupLabel", "browserComptLabel", "activeXFilterLabel", "browserAddonLabel", "browserLanguageLabel", "EncodeAutoLabel", "winFwLabel"}
+                            Assert.Equal("完了", form.Controls.Find(name, True).Single().Text)
+                        Next
                     End Using
                     Assert.True(New FWAuthorization().IsAuthorized(Assembly.GetEntryAssembly().Location))
                 End Sub)

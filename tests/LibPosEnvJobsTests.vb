@@ -46,7 +46,8 @@ Public Class LibPosEnvJobsTests
             Assert.Single(moved)
             Assert.Matches("_\d{14}$", moved(0))
             Assert.Contains("DRMライセンスファイルを移動しました", text)
-            Assert.True(Directory.Exists(drmDir & "/Cache"))
+            Assert.False(Directory.Exists(drmDir & "/Cache"))
+            Assert.True(Directory.Exists(drmDir & "/Cache" & moved(0).Substring(moved(0).LastIndexOf("_"c))))
         Finally
             Directory.Delete("C:", True)
         End Try

@@ -65,6 +65,30 @@ Friend Module TestSupport
         End Try
     End Sub
 
+    ''' <summary>The registry keys that the start's Windows7.txt and the basic settings write.</summary>
+    Friend ReadOnly WindowsKeys As String() = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt")).
+        Select(Function(l) l.Split(ControlChars.Tab)(0)).Concat({
+            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings",
+            "HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer",
+            "HKEY_CURRENT_USER\Software\Policies\Microsoft\Internet Explorer",
+            "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Ext",
+            "HKEY_LOCAL_MACHINE\SYSTEM\ControlSet001\Services\SharedAccess\Parameters\FirewallPolicy\StandardProfile\AuthorizedApplications\List"}).Distinct().ToArray()
+
+    ''' <summary>
+    ''' Writes the start's Windows 7 registry values (within a RegistryGuard of WindowsKeys) and
+    ''' builds EnvInfo again on them, since it reads the IE version when built.
+    ''' </summary>
+    Friend Sub OnWindows7()
+        Call New WindowsHost.Windows7().Prepare(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Windows7.txt"))
+        AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601),
+                  Function()
+                      EnvInfo.Instance.Recheck()
+                      Return EnvInfo.Instance
+                  End Function)
+        ' Without the protected mode value SetEnv shows no message box.
+        Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Internet Settings\Zones\2", True).DeleteValue("2500")
+    End Sub
+
     ''' <summary>The shared EnvInfo, first built under Windows 7 as the start builds it.</summary>
     Friend Function Env() As EnvInfo
         Return AsWindows(PlatformID.Win32NT, New Version(6, 1, 7601), Function() EnvInfo.Instance)

@@ -36,9 +36,10 @@ Public Class AllowPopup
     Public Function AllowPopupList(ByVal siteList As List(Of String)) As Integer
         Dim result As Integer
         For Each site As String In siteList
-            ' Each site gets an empty binary value; GetStatus looks only at its presence and type.
+            ' Each site gets the two zero bytes Internet Explorer stores for an allowed site; GetStatus
+            ' looks only at its presence and type.
             ' Always returns 0, and failures surface as exceptions.
-            Microsoft.Win32.Registry.SetValue(My.Settings.REG_ALLOW_POPUP, site, Array.CreateInstance(GetType(Byte), 0), Microsoft.Win32.RegistryValueKind.Binary)
+            Microsoft.Win32.Registry.SetValue(My.Settings.REG_ALLOW_POPUP, site, New Byte() {0, 0}, Microsoft.Win32.RegistryValueKind.Binary)
         Next
         Return result
     End Function

@@ -17,7 +17,7 @@ Public Class DRMRename
 		Else
 			drmDir = DRM_DIR_XP
 		End If
-		' A full path, so that File.Exists and File.Move find the file where it was written.
+		' A full path, so that File.Exists and Directory.Move find the file where it was written.
 		drmDir = IO.Path.GetFullPath(drmDir)
 		' ret(1) declares two elements, at indexes 0 and 1.
 		Dim ret(1) As String
@@ -42,11 +42,11 @@ Public Class DRMRename
 		' The first failure stops the loop, and a move already made is not undone.
 		Try
 			For Each fname As String In drmPath
-				' Only existing files are moved. A missing path or a directory is skipped without
-				' a message.
-				If IO.File.Exists(fname) Then
+				' Only existing files and folders are moved. A missing path is skipped without a
+				' message.
+				If IO.File.Exists(fname) OrElse IO.Directory.Exists(fname) Then
 					Dim distFname As String = fname & postfix
-					IO.File.Move(fname, distFname)
+					IO.Directory.Move(fname, distFname)
 					outStatusStr &= "DRMライセンスファイルを移動しました(" & fname & " → " & fname & postfix & ")" & System.Environment.NewLine
 				End If
 			Next

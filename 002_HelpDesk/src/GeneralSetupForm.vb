@@ -52,6 +52,7 @@ Public Class GeneralSetupForm
             Me.Cursor = Cursors.WaitCursor
 
             Call generalSetup()
+            Call checkStatus()
             _refreshLatch = True
 
             ' This line is reached whenever generalSetup returns without throwing, whatever the

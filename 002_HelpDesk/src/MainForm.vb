@@ -383,6 +383,7 @@ Public Class MainForm
                                    MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                    MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     Me.generalSetup()
+                    Me.checkEnv()
                     MessageBox.Show(ConstValues.Messages.I_GENERAL_SETUP_DONE, My.Application.Info.Title, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
