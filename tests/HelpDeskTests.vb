@@ -42,6 +42,38 @@ Public Class HelpDeskTests
     End Sub
 
     <Fact>
+    Public Sub EachStepShowsItsButtonsWholeAndUncovered()
+        Env()
+        Dim steps = GetType(MainForm).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(TroubleShootBase)) OrElse t.IsSubclassOf(GetType(FAQFormBase)))
+        Dim faults As New List(Of String)
+        For Each stepType As Type In steps
+            Using form As Form = CType(Activator.CreateInstance(stepType), Form)
+                form.Show()
+                For Each button As Button In allControls(form).OfType(Of Button)().Where(Function(b) b.Visible)
+                    ' Up to the form, the button must lie inside each container and no control above it may cover its centre.
+                    Dim area As New Rectangle(Point.Empty, button.Size)
+                    Dim centre As New Point(button.Width \ 2, button.Height \ 2)
+                    Dim c As Control = button
+                    Do Until c Is form
+                        area.Offset(c.Location)
+                        centre.Offset(c.Location)
+                        If Not c.Parent.ClientRectangle.Contains(area) Then faults.Add(stepType.Name & ": " & button.Text & " outside " & c.Parent.Name)
+                        For i As Integer = 0 To c.Parent.Controls.GetChildIndex(c) - 1
+                            If c.Parent.Controls(i).Visible AndAlso c.Parent.Controls(i).Bounds.Contains(centre) Then faults.Add(stepType.Name & ": " & button.Text & " under " & c.Parent.Controls(i).Name)
+                        Next
+                        c = c.Parent
+                    Loop
+                Next
+            End Using
+        Next
+        Assert.True(faults.Count = 0, String.Join(Environment.NewLine, faults))
+    End Sub
+
+    Private Shared Function allControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(allControls(c)))
+    End Function
+
+    <Fact>
     Public Sub VersionFormShowsTheRunningProgramsTitleAndVersion()
         Dim helpDesk As Assembly = GetType(MainForm).Assembly
         Assert.Equal("ユーザサポートツール", helpDesk.GetCustomAttribute(Of AssemblyTitleAttribute)().Title)

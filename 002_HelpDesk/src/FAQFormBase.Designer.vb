@@ -119,7 +119,6 @@ Partial Class FAQFormBase
         '
         'FAQFormBase
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(528, 413)
         Me.Controls.Add(Me.descriptionText)
