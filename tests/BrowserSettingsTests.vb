@@ -92,7 +92,7 @@ Public Class BrowserSettingsTests
 
         text = "earlier"
         Assert.True(Env().GetPopupAllowedStatus(_sites, text))
-        Assert.Equal("完了" & Environment.NewLine, text)
+        Assert.Equal("earlier完了" & Environment.NewLine, text)
     End Sub
 
     <Fact>
@@ -117,6 +117,10 @@ Public Class BrowserSettingsTests
         Assert.Equal(64UI, BitConverter.ToUInt32(value, 12))
         Assert.Equal(2UI, BitConverter.ToUInt32(value, 20))
         Assert.True(Env().GetBrowserCompatibilityStatus(New List(Of String) From {"a.jp", "b.jp"}))
+
+        ' A site is not taken as registered for lying inside a longer entry.
+        compat.SetBrowserCompatibilityStatus(New List(Of String) From {"www.c.jp"}, text)
+        Assert.False(Env().GetBrowserCompatibilityStatus(New List(Of String) From {"c.jp"}))
     End Sub
 
     <Fact>

@@ -40,6 +40,7 @@ Public Class DeviceChecksTests
             Assert.True(ie.IsOK(New Version("6.00.2800.1106")))
             Assert.True(ie.IsOK(New Version(9, 0, 8112, 16421)))
             Assert.False(ie.IsOK(New Version(9, 0, 8112, 16422)))
+            Assert.False(ie.IsOK(New Version(9, 0, 8113, 0)))
             Assert.False(ie.IsOK(New Version(10, 0)))
 
             Registry.SetValue(IE_KEY, "svcVersion", "11.0.9600.16384")

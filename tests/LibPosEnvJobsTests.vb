@@ -7,13 +7,13 @@ Public Class LibPosEnvJobsTests
     Private Const AX_CACHE As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Internet Settings\ActiveX Cache"
 
     <Fact>
-    Public Sub AnAuthorizedProgramIsFoundByItsExactPath()
+    Public Sub AnAuthorizedProgramIsFoundByItsPathInAnyCase()
         Using New RegistryGuard(FW_LIST)
             Dim fw As New FWAuthorization()
             Assert.False(fw.IsAuthorized("/opt/app/HelpDesk.exe"))
             fw.AuthorizeProgram("ユーザサポートツール", "/opt/app/HelpDesk.exe")
             Assert.True(New FWAuthorization().IsAuthorized("/opt/app/HelpDesk.exe"))
-            Assert.False(fw.IsAuthorized("/opt/app/helpdesk.exe"))
+            Assert.True(fw.IsAuthorized("/opt/app/helpdesk.exe"))
         End Using
     End Sub
 

@@ -11,6 +11,7 @@ Public Class OSCheckTests
     <InlineData(PlatformID.Win32NT, 6, 0, OSCheck.OS_TYPE_ENUM.WinVista)>
     <InlineData(PlatformID.Win32NT, 6, 1, OSCheck.OS_TYPE_ENUM.AfterWin7)>
     <InlineData(PlatformID.Win32NT, 6, 2, OSCheck.OS_TYPE_ENUM.AfterWin7)>
+    <InlineData(PlatformID.Win32NT, 10, 0, OSCheck.OS_TYPE_ENUM.AfterWin7)>
     Public Sub EachWindowsVersionGetsItsTypeAndIsComparedInReleaseOrder(platform As PlatformID, major As Integer, minor As Integer, expected As OSCheck.OS_TYPE_ENUM)
         Dim os As OSCheck = AsWindows(platform, New Version(major, minor), Function() New OSCheck())
 

@@ -22,8 +22,7 @@ Public Class AllowPopup
             End If
         Next
         If result Then
-            ' On success, any text already in outStatusStr is replaced, not appended to.
-            outStatusStr = "完了" & System.Environment.NewLine
+            outStatusStr &= "完了" & System.Environment.NewLine
         End If
         Return result
     End Function

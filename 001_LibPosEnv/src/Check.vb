@@ -822,17 +822,18 @@ Public Class AdobeReaderCheck
     ''' <summary>
     ''' This reads the App Paths default value, which holds the executable path, and returns only
     ''' the major part of that file's version. For example, file version 11.0.23 gives "11". It
-    ''' returns String.Empty when the key is absent.
+    ''' returns String.Empty when the key or its default value is absent.
     ''' </summary>
     Private Function getVersion(regPath As String) As String
         Dim result As String
         result = String.Empty
 
+        Dim regKey As RegistryKey = Nothing
         Try
-            Dim regKey As RegistryKey = My.Computer.Registry.LocalMachine. _
+            regKey = My.Computer.Registry.LocalMachine. _
                 OpenSubKey(regPath)
 
-            If Not regKey Is Nothing Then
+            If Not regKey Is Nothing AndAlso regKey.GetValue("") IsNot Nothing Then
                 Dim verStr As String = regKey.GetValue("").ToString()
 
                 Dim info As FileVersionInfo = FileVersionInfo.GetVersionInfo(verStr)
@@ -842,7 +843,7 @@ Public Class AdobeReaderCheck
             End If
 
         Finally
-            My.Computer.Registry.CurrentUser.Close()
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
 
         Return result
@@ -991,10 +992,11 @@ Public Class FlashPlayerCheck
         Dim isExist As Boolean
         isExist = False
 
+        Dim regKey As RegistryKey = Nothing
         Try
             ' The key is opened here only to test whether it exists. The value itself is read
             ' afterwards by full path.
-            Dim regKey As RegistryKey = My.Computer.Registry.LocalMachine.
+            regKey = My.Computer.Registry.LocalMachine.
                 OpenSubKey(REG_FLASH_EXE_FILE_PATH)
 
             ' キーがあった場合
@@ -1003,7 +1005,7 @@ Public Class FlashPlayerCheck
             End If
 
         Finally
-            My.Computer.Registry.CurrentUser.Close()
+            If regKey IsNot Nothing Then regKey.Close()
         End Try
 
         If (isExist) Then
@@ -1260,6 +1262,9 @@ Public Class OSCheck
                     Case Else
                         result = OS_TYPE_ENUM.AfterWin7
                 End Select
+            Else
+                ' Major 10 and later (Windows 10 and 11) are AfterWin7 too.
+                result = OS_TYPE_ENUM.AfterWin7
             End If
         Else
             Throw New ArgumentException("OSタイプの識別に失敗：想定外のPlatformID")

@@ -27,7 +27,7 @@ Public Class CreateShortcut
 			If begindx < 0 Then
 				iepath = iepath.Replace("%1", "")
 			Else
-				iepath = iepath.Substring(begindx + 1, enddx - 1)
+				iepath = iepath.Substring(begindx + 1, enddx - begindx - 1)
 			End If
 
 		Catch e As Exception

@@ -37,9 +37,9 @@ Public Class FWAuthorization
 		Dim ret As Boolean = False
 		Dim fw As NetFwTypeLib.INetFwMgr = CType(CreateObject(FW_MANAGER_PROG_ID), NetFwTypeLib.INetFwMgr)
 		For Each auth As NetFwTypeLib.INetFwAuthorizedApplication In fw.LocalPolicy.CurrentProfile.AuthorizedApplications
-			' Paths must match exactly, including case. The loop visits every entry even after a
-			' match.
-			If auth.ProcessImageFileName = progPath Then
+			' Paths match whatever their letter case, as Windows paths do. The loop visits every
+			' entry even after a match.
+			If String.Equals(auth.ProcessImageFileName, progPath, StringComparison.OrdinalIgnoreCase) Then
 				ret = True
 			End If
 		Next

@@ -9,7 +9,7 @@ Public Class RTextManager
     ''' file name can be appended directly.
     ''' </summary>
     Private Function GetDirPathOfDLAx() As String
-        Dim cacheDirPath As String = My.Computer.Registry.GetValue(My.Settings.REG_ACTIVE_X_CACHE_PATH, "0", "").ToString
+        Dim cacheDirPath As String = If(My.Computer.Registry.GetValue(My.Settings.REG_ACTIVE_X_CACHE_PATH, "0", ""), "").ToString
         If (Not (cacheDirPath.EndsWith("\"))) Then
             cacheDirPath = (cacheDirPath & "\")
         End If
@@ -17,11 +17,11 @@ Public Class RTextManager
     End Function
 
     ''' <summary>
-    ''' Copies the file, overwriting any existing one, into the fixed folder and registers it.
+    ''' Copies the file, overwriting any existing one, into the ActiveX cache folder and registers it.
     ''' Without /s, Regsvr32 shows its own result dialog.
     ''' </summary>
     Public Sub installFromWeb(ByVal insHtmlFilePath As String)
-        Dim registerFilePath = "C:\Windows\Downloaded Program Files\" & My.Settings.FILE_NAME_RTEXT_OCX
+        Dim registerFilePath = GetDirPathOfDLAx() & My.Settings.FILE_NAME_RTEXT_OCX
         My.Computer.FileSystem.CopyFile(insHtmlFilePath, registerFilePath, True)
         Dim proc As Process
         proc = System.Diagnostics.Process.Start("Regsvr32.exe", """" & registerFilePath & """")

@@ -14,8 +14,9 @@ Public Class RegistryAgent
     Public Shared Function IsExistSubKey(ByVal key As String) As Boolean
         ' Nothing comes back for a missing key and for a path whose hive prefix OpenRegistry does
         ' not recognise, so both read as "not present".
-        Dim subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
-        Return Not (subkey Is Nothing)
+        Using subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
+            Return Not (subkey Is Nothing)
+        End Using
     End Function
     ''' <summary>指定のCLSIDが存在するかをレジストリから検索する。</summary>
     ''' <param name="clsid">検索対象CLSID文字列</param>
@@ -112,9 +113,10 @@ Public Class RegistryAgent
     ''' <returns>取得した値名称のリスト</returns>
     ''' <remarks>（デフォルト）を示す値名称は空文字で返されます。</remarks>
     Public Shared Function GetRegNames(ByVal key As String) As String()
-        Dim subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
-        If subkey Is Nothing Then Return New String() {}
-        Return subkey.GetValueNames()
+        Using subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
+            If subkey Is Nothing Then Return New String() {}
+            Return subkey.GetValueNames()
+        End Using
     End Function
     ''' <summary>
     ''' レジストリキーへのアクセスを開きます。
@@ -140,11 +142,12 @@ Public Class RegistryAgent
     ''' </summary>
     ''' <param name="key">レジストリキー文字列</param>
     Public Shared Function GetSubKeyNames(ByVal key As String) As String()
-        Dim subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
-        If subkey Is Nothing Then
-            Return New String() {}
-        End If
-        Return subkey.GetSubKeyNames()
+        Using subkey As Microsoft.Win32.RegistryKey = OpenRegistry(key, False)
+            If subkey Is Nothing Then
+                Return New String() {}
+            End If
+            Return subkey.GetSubKeyNames()
+        End Using
     End Function
 
     ''' <summary>
@@ -182,7 +185,9 @@ Public Class RegistryAgent
         End Try
 
         'キーの存在で戻り値を判断する
-        Return Not regkey.GetSubKeyNames.Contains(subkey)
+        Dim deleted As Boolean = Not regkey.GetSubKeyNames.Contains(subkey)
+        regkey.Close()
+        Return deleted
 
     End Function
 

@@ -26,13 +26,12 @@ Public Class SetBrowserCompatibility
     ''' <param name="site"></param>
     ''' <returns></returns>
     Private Shared Function convertUserFilterSite(ByVal site As String) As Byte()
-        ' Each UTF-8 byte is followed by a zero byte. For ASCII this equals UTF-16LE, e.g. "a.jp"
-        ' gives 8 bytes. Non-ASCII characters yield more byte pairs than characters.
+        ' UTF-16LE, two bytes per character, e.g. "a.jp" gives 8 bytes.
         Dim list As New List(Of Byte)
-        Dim siteByte As Byte() = Text.Encoding.UTF8.GetBytes(site)
-        For i As Integer = 0 To siteByte.Length - 1
+        Dim siteByte As Byte() = Text.Encoding.Unicode.GetBytes(site)
+        For i As Integer = 0 To siteByte.Length - 1 Step 2
             Dim val As Byte = siteByte(i)
-            list.Add(val) : list.Add(0)
+            list.Add(val) : list.Add(siteByte(i + 1))
         Next
 
         Return list.ToArray
@@ -223,14 +222,15 @@ Public Class SetBrowserCompatibility
     ''' <returns></returns>
     Private Shared Function containsBrowserCompatibilitySite(ByVal site As String, ByVal regValue As Byte()) As Boolean
         ' Values shorter than 20 bytes never match. The search starts at offset 20, which includes
-        ' the count fields.
+        ' the count fields. The site is looked for with its length field before it, so that it
+        ' matches a whole entry and not a part of a longer one.
         If (regValue Is Nothing) Then
             Return False
         ElseIf (regValue.Length < 20) Then
             Return False
         End If
 
-        Dim siteByte As Byte() = convertUserFilterSite(site)
+        Dim siteByte As Byte() = BitConverter.GetBytes(Convert.ToUInt16(site.Length)).Concat(convertUserFilterSite(site)).ToArray
 
         '//  index 20 dataCount=4byte
         '//        24            length=4byte
@@ -238,7 +238,6 @@ Public Class SetBrowserCompatibility
         '//    {0x77, 0x65, 0x2E, 0x63, 0x6F, 0x6D};
 
         Dim index As Integer = 0
-        ' An empty site string leaves siteByte empty, so indexing it throws.
         For i As Integer = 20 To UBound(regValue)
             If (regValue(i) = siteByte(index)) Then
                 index += 1
@@ -246,6 +245,8 @@ Public Class SetBrowserCompatibility
                     Return True
                 End If
             Else
+                ' The next try starts one byte after the start of this partial match.
+                i -= index
                 index = 0
             End If
         Next

@@ -50,10 +50,10 @@ Public MustInherit Class VersionCheck
                 If requiredVersion.Minor < .Version.Minor Then
                     OK = True
                 ElseIf requiredVersion.Minor = .Version.Minor Then
-                    If requiredVersion.MajorRevision < .Version.MajorRevision Then
+                    If requiredVersion.Build < .Version.Build Then
                         OK = True
-                    ElseIf requiredVersion.MajorRevision = .Version.MajorRevision Then
-                        If requiredVersion.MinorRevision <= .Version.MinorRevision Then
+                    ElseIf requiredVersion.Build = .Version.Build Then
+                        If requiredVersion.Revision <= .Version.Revision Then
                             OK = True
                         End If
                     End If
@@ -69,12 +69,14 @@ Public MustInherit Class VersionCheck
     ''' <returns>バージョンオブジェクト</returns>
     Private Function getInstalledVersion() As Version
         ' If the first value is missing or empty, the second value name is tried.
-        Dim versionStr As String = My.Computer.Registry.GetValue(_registryPath, _registryValueName, "0.0.0.0").ToString()
+        Dim versionStr As String = CStr(My.Computer.Registry.GetValue(_registryPath, _registryValueName, "0.0.0.0"))
         If String.IsNullOrEmpty(versionStr) OrElse versionStr = "0.0.0.0" Then
             If Not String.IsNullOrEmpty(_registryValueName2) Then
-                versionStr = My.Computer.Registry.GetValue(_registryPath, _registryValueName2, "0.0.0.0").ToString()
+                versionStr = CStr(My.Computer.Registry.GetValue(_registryPath, _registryValueName2, "0.0.0.0"))
             End If
         End If
+        ' A missing key (Nothing) or an empty value reads as version 0.0.0.0.
+        If String.IsNullOrEmpty(versionStr) Then versionStr = "0.0.0.0"
         ' Turns commas into dots, so "11,0,9600,16384" becomes "11.0.9600.16384". The Version
         ' constructor throws on text it cannot parse.
         versionStr = versionStr.Replace(Char.Parse(","), Char.Parse("."))
