@@ -90,6 +90,12 @@ Public Class JoinedPartsTests
             WithStubPrograms(
                 Sub()
                     Using form As New GeneralSetupForm()
+                        ' The basic settings made from the main window show once this window is active again.
+                        form.Show()
+                        Call New Prerequisite().SetEnv()
+                        invoke(form, "GeneralSetupForm_Activated", form, EventArgs.Empty)
+                        Assert.Equal("完了", form.Controls.Find("popupLabel", True).Single().Text)
+
                         Dim texts As List(Of String) = AnsweringMessageBoxes(Sub() invoke(form, "genSetButton_Click", form, EventArgs.Empty))
                         Assert.Equal(4, texts.Count)
                         Assert.Contains("Windowsファイアウォールの例外登録", texts(1))

@@ -30,7 +30,7 @@ Public Class CacheClearForm
                         _ignoreErrs = True
                     End If
                 End If
-            Catch ex As System.Security.SecurityException
+            Catch ex As Exception When TypeOf ex Is System.Security.SecurityException OrElse TypeOf ex Is UnauthorizedAccessException
                 If Not (_ignoreErrs) Then
                     If Windows.Forms.MessageBox.Show(ex.Message & System.Environment.NewLine & System.Environment.NewLine & "同様のエラーを今後も報告しますか？", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
                         _ignoreErrs = True

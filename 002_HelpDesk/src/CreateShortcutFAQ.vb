@@ -149,7 +149,9 @@ Public Class CreateShortcutFAQ
             Try
                 getIEPath = CStr(applicationObject.FullName)
             Finally
-                ' Drops the local reference whether or not reading FullName succeeded.
+                ' Ends the browser that the object started and drops the local reference, whether
+                ' or not reading FullName succeeded.
+                applicationObject.Quit()
                 applicationObject = Nothing
             End Try
         End If

@@ -283,7 +283,7 @@ Public Class FAQFormBase
 
             ' 目標文字列を検索し、該当すればスタイルを設定
             '   ２文字以上ないと反応しない(短い文字列指定NG)
-            If .Find(targetStr) > 0 Then
+            If .Find(targetStr) >= 0 Then
 
                 ' スタイルに応じて処理
                 Select Case style

@@ -71,8 +71,13 @@ Public Class FAQListForms
     End Sub
 
     Private Shared Sub troubleShoot_Closed(ByVal sender As TroubleShootBase)
+        Dim steps As TroubleShootBase() = currentScenario.ToArray()
         currentScenario.Clear()
         isRunning = False
+        ' The steps hidden on the way close with the scenario.
+        For Each tsb As TroubleShootBase In steps
+            If tsb IsNot sender Then tsb.Close()
+        Next
     End Sub
 
     Private Shared Function createScenarioList(ByVal scenarioID As String) As Boolean

@@ -53,7 +53,6 @@ Public Class GeneralSetupForm
 
             Call generalSetup()
             Call checkStatus()
-            _refreshLatch = True
 
             ' This line is reached whenever generalSetup returns without throwing, whatever the
             ' user answered to the prompts inside it.
@@ -82,8 +81,9 @@ Public Class GeneralSetupForm
     ''' <param name="e">イベント引数</param>
     Private Sub GeneralSetupForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The labels start as red 未完 from the designer, so any item whose check has not run yet
-        ' keeps that look.
+        ' keeps that look. From now on each activation checks again.
         Call checkStatus()
+        _refreshLatch = True
     End Sub
 
     ''' <summary>

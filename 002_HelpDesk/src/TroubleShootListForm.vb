@@ -142,6 +142,11 @@ Public NotInheritable Class TroubleShootListForm
     End Sub
 
     Private Sub troubleShoot_Closed(ByVal sender As TroubleShootBase)
+        Dim steps As TroubleShootBase() = _currentScenario.ToArray()
         _currentScenario.Clear()
+        ' The steps hidden on the way close with the scenario.
+        For Each tsb As TroubleShootBase In steps
+            If tsb IsNot sender Then tsb.Close()
+        Next
     End Sub
 End Class

@@ -16,6 +16,10 @@ Namespace Global.SHDocVw
                 Return ""
             End Get
         End Property
+
+        ' No browser runs behind this object, so there is none to end.
+        Public Sub Quit()
+        End Sub
     End Class
 
 End Namespace
