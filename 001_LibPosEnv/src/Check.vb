@@ -137,7 +137,7 @@ Public Class WmpAssociation
         ' An empty value name writes the key's default value, which is the value
         ' getClientsMediaDefault reads.
         Microsoft.Win32.Registry.SetValue(regKey, "", _
-                                          CObj(app), RegistryValueKind.String)
+                                          app, RegistryValueKind.String)
     End Sub
 
     ' ★★★Win7以降への対応
@@ -305,7 +305,7 @@ Public Class WmpAssociation
         Dim result As Boolean = True
 
         Dim protocols() As String = getProtocols()
-        Dim regFileExt As String = "HKEY_CURRENT_USER\Software\Microsoft\Shell\Associations\UrlAssociations\{0}\"
+        Dim regUrlAssoc As String = "HKEY_CURRENT_USER\Software\Microsoft\Shell\Associations\UrlAssociations\{0}\"
 
         ' Only Nothing is rejected here. An empty protocol list returns True with no detail lines,
         ' whereas the extension check fails on an empty list.
@@ -318,18 +318,18 @@ Public Class WmpAssociation
 
         ' WMP11の属する「HKEY_LOCAL_MACHINE\SOFTWARE\Clients\Media\Windows Media Player\Capabilities\URLAssociations」にすべてのプロトコル用の
         ' キーがあるのでキーの数分ループする
-        For Each ft As String In protocols
+        For Each protocol As String In protocols
 
             If (EnvInfo.Instance.OS.OsType = OSCheck.OS_TYPE_ENUM.AfterWin7) Then
-                Dim regFileApp As String = String.Format(regFileExt, ft) + "UserChoice\"
+                Dim regUserChoice As String = String.Format(regUrlAssoc, protocol) + "UserChoice\"
                 Dim progId As String
-                progId = RegistryAgent.GetRegValString(regFileApp, "Progid", "")
+                progId = RegistryAgent.GetRegValString(regUserChoice, "Progid", "")
 
                 If (Not String.IsNullOrEmpty(progId)) Then
 
                     Dim regWmpProgId As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Clients\Media\Windows Media Player\Capabilities\URLAssociations\"
                     Dim wmpProgId As String
-                    wmpProgId = RegistryAgent.GetRegValString(regWmpProgId, ft, "")
+                    wmpProgId = RegistryAgent.GetRegValString(regWmpProgId, protocol, "")
 
                     ' This comparison is case-sensitive, unlike the one in the file-extension
                     ' check.
@@ -338,7 +338,7 @@ Public Class WmpAssociation
                         result = False
                         outStatusStr = outStatusStr _
                                        & String.Format("プロトコル[{0,-5}] 現在の関連付けProgid[{1,-8}] WMPのProgid[{2,-8}]", _
-                                                       ft, _
+                                                       protocol, _
                                                        progId, _
                                                        wmpProgId) _
                                        & System.Environment.NewLine
@@ -346,17 +346,17 @@ Public Class WmpAssociation
                         ' OSに登録されている上書き関連付け情報が、WMPが登録しようとしている関連付け情報と一致している
                         outStatusStr = outStatusStr _
                                        & String.Format("プロトコル[{0,-5}] 現在の関連付け[{1,-8}]", _
-                                                       ft, _
+                                                       protocol, _
                                                        progId) _
                                        & System.Environment.NewLine
                     End If
                 Else
                     ' Without a per-user ProgID, the machine-wide open command of the protocol
                     ' decides. An empty command counts as not associated.
-                    Dim app As String = RegistryAgent.GetRegValDefault(String.Format("HKEY_CLASSES_ROOT\{0}\shell\open\command\", ft), "")
+                    Dim app As String = RegistryAgent.GetRegValDefault(String.Format("HKEY_CLASSES_ROOT\{0}\shell\open\command\", protocol), "")
                     outStatusStr = outStatusStr _
                                    & String.Format("プロトコル[{0,-5}] 現在の関連付け[{1}]", _
-                                                   ft, _
+                                                   protocol, _
                                                    app) _
                                    & System.Environment.NewLine
 
@@ -370,7 +370,7 @@ Public Class WmpAssociation
                 ' to log.
                 outStatusStr = outStatusStr _
                                & String.Format("プロトコル[{0,-5}]", _
-                                                ft) _
+                                                protocol) _
                                & System.Environment.NewLine
             End If
         Next
@@ -435,15 +435,14 @@ Public Class WmpAssociation
                         ' Administrators グループにフルコントロールのアクセス許可を設定
                         ' =============================================================================
                         Dim SubKeySec As System.Security.AccessControl.RegistrySecurity = existingRegWin7.GetAccessControl()
-                        ' Despite its name, this is an Allow entry giving Administrators
-                        ' FullControl. InheritanceFlags.None limits it to this key and keeps it
-                        ' off subkeys. It is set before Progid is written.
-                        Dim Deny As New System.Security.AccessControl.RegistryAccessRule("Administrators", _
+                        ' This is an Allow entry giving Administrators FullControl. InheritanceFlags.None
+                        ' limits it to this key and keeps it off subkeys. It is set before Progid is written.
+                        Dim fullControlRule As New System.Security.AccessControl.RegistryAccessRule("Administrators", _
                                                                                          RegistryRights.FullControl, _
                                                                                          System.Security.AccessControl.InheritanceFlags.None, _
                                                                                          System.Security.AccessControl.PropagationFlags.None, _
                                                                                          AccessControlType.Allow)
-                        SubKeySec.AddAccessRule(Deny)
+                        SubKeySec.AddAccessRule(fullControlRule)
                         existingRegWin7.SetAccessControl(SubKeySec)
 
                         ' =====================================================================================
@@ -489,7 +488,7 @@ Public Class WmpAssociation
         Dim result As Boolean = True
 
         Dim protocols() As String = getProtocols()
-        Dim regFileExt As String = "HKEY_CURRENT_USER\Software\Microsoft\Shell\Associations\UrlAssociations\{0}\"
+        Dim regUrlAssoc As String = "HKEY_CURRENT_USER\Software\Microsoft\Shell\Associations\UrlAssociations\{0}\"
 
         If (protocols Is Nothing) Then
             outStatusStr = outStatusStr _
@@ -498,25 +497,25 @@ Public Class WmpAssociation
             Return False
         End If
 
-        For Each ft As String In protocols
+        For Each protocol As String In protocols
 
 
             ' Nothing is written before Windows 7, where protocols is empty anyway.
             If (EnvInfo.Instance.OS.OsType = OSCheck.OS_TYPE_ENUM.AfterWin7) Then
                 Dim regWmpProgId As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Clients\Media\Windows Media Player\Capabilities\URLAssociations\"
-                Dim wmpProgId As String = RegistryAgent.GetRegValString(regWmpProgId, ft, "")
+                Dim wmpProgId As String = RegistryAgent.GetRegValString(regWmpProgId, protocol, "")
 
                 If String.IsNullOrEmpty(wmpProgId) Then
                     ' WMPの関連付けファイルタイプが取得できない
                     outStatusStr = outStatusStr _
                              & String.Format("プロトコル[{0,-5}]のProgidが取得できませんでした。", _
-                                             ft) _
+                                             protocol) _
                              & System.Environment.NewLine
                     result = False
                 Else
 
-                    Dim regFileApp As String = String.Format(regFileExt, ft) + "UserChoice\"
-                    Microsoft.Win32.Registry.SetValue(regFileApp, "Progid", _
+                    Dim regUserChoice As String = String.Format(regUrlAssoc, protocol) + "UserChoice\"
+                    Microsoft.Win32.Registry.SetValue(regUserChoice, "Progid", _
                                                       wmpProgId, RegistryValueKind.String)
                 End If
             End If
@@ -546,7 +545,7 @@ Public Class WmpAssociation
         Dim result As Boolean = True
         ' This collects the detail lines of both association checks. They are appended after a
         ' blank line at the very end, below the summary lines.
-        Dim iifoStr As String = ""
+        Dim detailStr As String = ""
 
         If (Not isAccessEnabled()) Then
             outStatusStr = outStatusStr _
@@ -556,7 +555,7 @@ Public Class WmpAssociation
             result = False
         End If
 
-        If (Not isFileAssociated(iifoStr)) Then
+        If (Not isFileAssociated(detailStr)) Then
             outStatusStr = outStatusStr _
                 & "未設定" & "→" _
                 & "Windows Media Playerは全項目の既定のプログラムに設定されていません。" _
@@ -564,7 +563,7 @@ Public Class WmpAssociation
             result = False
         End If
 
-        If (Not isProtocolAssociated(iifoStr)) Then
+        If (Not isProtocolAssociated(detailStr)) Then
             outStatusStr = outStatusStr _
                 & "未設定" & "→" _
                 & "Windows Media Playerは全プロトコルの既定のプログラムに設定されていません。" _
@@ -592,7 +591,7 @@ Public Class WmpAssociation
             & System.Environment.NewLine
 
         outStatusStr = outStatusStr _
-            & iifoStr
+            & detailStr
         Return result
     End Function
 
@@ -1291,13 +1290,11 @@ Public Class OSCheck
                     WbemScripting.WbemQueryFlagEnum.wbemQueryFlagReturnImmediately)
 
             For Each objItem As WbemScripting.SWbemObject In objItems
-                Dim factor As Object = objItem.Properties_.Item("OSArchitecture", 0)
+                Dim prop As WbemScripting.SWbemProperty = objItem.Properties_.Item("OSArchitecture", 0)
 
-                If (factor Is Nothing) Then
+                If (prop Is Nothing) Then
                     Continue For
                 End If
-
-                Dim prop As WbemScripting.SWbemProperty = factor
 
                 ' The first instance that has the property wins. There are three outcomes: that
                 ' value, "" on any exception, or "不明" when no instance supplies it.

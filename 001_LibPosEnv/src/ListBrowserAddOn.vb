@@ -33,25 +33,25 @@ Public Class ListBrowserAddOn
             outStatusStr &= System.Environment.NewLine
         Next
         outStatusStr &= "------------[ブラウザ拡張]-------------" & System.Environment.NewLine
-        Dim browserName As String
-        Dim browserTitle As String
-        Dim fmtStr As String
+        Dim extensionName As String
+        Dim titleKey As String
+        Dim extensionKey As String
         For Each ietitle As String In RegistryAgent.GetSubKeyNames(REG_SUBKEY_IE_EXTENSIONS)
             outStatusStr &= ietitle & " "
-            fmtStr = String.Format(REG_SUBKEY_FORMAT_IE_EXTENSIONS, ietitle)
+            extensionKey = String.Format(REG_SUBKEY_FORMAT_IE_EXTENSIONS, ietitle)
             ' ButtonText is preferred, and MenuText is used when it is missing or empty.
-            browserName = RegistryAgent.GetRegValString(fmtStr, "ButtonText")
-            If String.IsNullOrEmpty(browserName) = True Then
-                browserName = RegistryAgent.GetRegValString(fmtStr, "MenuText")
+            extensionName = RegistryAgent.GetRegValString(extensionKey, "ButtonText")
+            If String.IsNullOrEmpty(extensionName) = True Then
+                extensionName = RegistryAgent.GetRegValString(extensionKey, "MenuText")
             End If
-            outStatusStr &= browserName & System.Environment.NewLine
+            outStatusStr &= extensionName & System.Environment.NewLine
         Next
         For Each title As String In RegistryAgent.GetSubKeyNames(REG_SUBKEY_IE_ACTIVITIES)
             ' The title label is repeated on every entry line below it.
-            browserTitle = REG_SUBKEY_IE_ACTIVITIES & title & "\"
-            Dim percent As Integer = 12
-            For Each name As String In RegistryAgent.GetSubKeyNames(browserTitle)
-                Dim fullRegKey As String = browserTitle & name & "\"
+            titleKey = REG_SUBKEY_IE_ACTIVITIES & title & "\"
+            Dim titleWidth As Integer = 12
+            For Each name As String In RegistryAgent.GetSubKeyNames(titleKey)
+                Dim fullRegKey As String = titleKey & name & "\"
 
                 Dim deleted As Integer = RegistryAgent.GetRegValInt(fullRegKey, "Deleted")
                 Dim enabled As Integer = RegistryAgent.GetRegValInt(fullRegKey, "Enabled")
@@ -61,8 +61,8 @@ Public Class ListBrowserAddOn
                 ' PadRight(10), which adds 8 spaces for 12 bytes in all. Titles of 12 bytes or
                 ' more are shown as they are.
                 Dim leng As Integer = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(title)
-                If leng < percent Then
-                    outStatusStr &= "[" & title.PadRight(percent - (leng - title.Length), " "c) & "]"
+                If leng < titleWidth Then
+                    outStatusStr &= "[" & title.PadRight(titleWidth - (leng - title.Length), " "c) & "]"
                 Else
                     outStatusStr &= "[" & title & "]"
                 End If

@@ -27,14 +27,7 @@ Public Class SetBrowserCompatibility
     ''' <returns></returns>
     Private Shared Function convertUserFilterSite(ByVal site As String) As Byte()
         ' UTF-16LE, two bytes per character, e.g. "a.jp" gives 8 bytes.
-        Dim list As New List(Of Byte)
-        Dim siteByte As Byte() = Text.Encoding.Unicode.GetBytes(site)
-        For i As Integer = 0 To siteByte.Length - 1 Step 2
-            Dim val As Byte = siteByte(i)
-            list.Add(val) : list.Add(siteByte(i + 1))
-        Next
-
-        Return list.ToArray
+        Return Text.Encoding.Unicode.GetBytes(site)
     End Function
 
     ''' <summary>
@@ -114,7 +107,7 @@ Public Class SetBrowserCompatibility
             End If
 
             ' 新規追加
-            count += Convert.ToUInt32(1)
+            count += 1UI
             filterData.AddRange(createUserFilterData(site))
         Next
 

@@ -402,13 +402,13 @@ Public Class TrustSites
             Throw New Exception("Flagsの値が数値として読み込めないためエラーが発生しました。")
         End If
 
-        Dim visibleFlagInt As Byte = 4 'ビットを反転させたもの(フラグが立っているとoffにしたい)0000 0100-->1111 1011
+        Dim httpsRequiredFlagInt As Byte = 4 'ビットを反転させたもの(フラグが立っているとoffにしたい)0000 0100-->1111 1011
         ' Not on the Byte 4 gives 251 (1111 1011), the mask used below.
-        Dim invVisibleFlagInt As Byte = CByte(Not visibleFlagInt)
+        Dim invHttpsRequiredFlagInt As Byte = CByte(Not httpsRequiredFlagInt)
 
         ' Only the bit with value 4 is cleared and every other bit is kept. For example, Flags 71
         ' (&H47) becomes 71 And 251 = 67 (&H43).
-        Dim targetFlagInt As Byte = CByte(invVisibleFlagInt And valueInt)
+        Dim targetFlagInt As Byte = CByte(invHttpsRequiredFlagInt And valueInt)
 
         'Flagsのビットを落とす
         Microsoft.Win32.Registry.SetValue(My.Settings.REG_TRUSTED_ZONE, "Flags", targetFlagInt, RegistryValueKind.DWord)

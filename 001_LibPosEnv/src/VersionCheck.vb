@@ -79,7 +79,7 @@ Public MustInherit Class VersionCheck
         If String.IsNullOrEmpty(versionStr) Then versionStr = "0.0.0.0"
         ' Turns commas into dots, so "11,0,9600,16384" becomes "11.0.9600.16384". The Version
         ' constructor throws on text it cannot parse.
-        versionStr = versionStr.Replace(Char.Parse(","), Char.Parse("."))
+        versionStr = versionStr.Replace(","c, "."c)
         Dim version As Version = New Version(versionStr)
         Return version
     End Function
