@@ -89,8 +89,8 @@ Public Class DrmClearFAQ
         With descriptionText
             ' Find returns the match index, or -1, and selects the match. The colour applies to
             ' that selection. A match at index 0 is not coloured because the test is > 0.
-            Dim searchWord As Integer = .Find("※ご注意ください※")
-            If searchWord > 0 Then
+            Dim foundIndex As Integer = .Find("※ご注意ください※")
+            If foundIndex > 0 Then
                 .SelectionColor = Color.Red
             End If
             ' Moves the caret back to the start and clears the selection, so the text does not

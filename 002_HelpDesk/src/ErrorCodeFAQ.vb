@@ -81,7 +81,7 @@ Public Class ErrorCodeFAQ
     ''' <summary>
     ''' Refreshes on every show, so a reused instance displays its current state.
     ''' </summary>
-    Private Sub VodSamplePlayFAQ_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+    Private Sub ErrorCodeFAQ_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible Then
             Me.refreshScreen()
         End If

@@ -207,7 +207,7 @@ Public Class FAQFormBase
     ''' <summary>
     ''' Fires on every close, including the title-bar close box, not only after closeButton.
     ''' </summary>
-    Private Sub TroubleShootBase_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FAQFormBase_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' TroubleShootedイベントを発生させる
         RaiseEvent TroubleShooted(Me)
     End Sub
@@ -216,7 +216,7 @@ Public Class FAQFormBase
     ''' Skipped in the designer so the design surface keeps the placeholder texts. Shown has no such
     ''' check.
     ''' </summary>
-    Private Sub TroubleShootBase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FAQFormBase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' {外観}の表示を反映
         If Not Me.DesignMode Then refreshScreen()
     End Sub

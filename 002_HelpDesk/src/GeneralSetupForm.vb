@@ -264,12 +264,12 @@ Public Class GeneralSetupForm
     ''' 信頼されたサイトの設定状態をチェックします。
     ''' </summary>
     Private Sub checkTrustSites()
-        Dim sitesColl As String
+        Dim site As String
         Dim listSites As New List(Of String)
         ' The settings collection is copied into a List because GetStatus takes a List(Of String).
         ' An empty setting gives an empty list.
-        For Each sitesColl In My.Settings.TRUSTED_SITES
-            listSites.Add(sitesColl)
+        For Each site In My.Settings.TRUSTED_SITES
+            listSites.Add(site)
         Next
 
         Dim ts As New TrustSites
@@ -293,10 +293,10 @@ Public Class GeneralSetupForm
     ''' ポップアップを許可するサイトの設定状態をチェックします。
     ''' </summary>
     Private Sub checkPopupSites()
-        Dim sitesColl As String
+        Dim site As String
         Dim listSites As New List(Of String)
-        For Each sitesColl In My.Settings.ALLOW_POPUP_SITES
-            listSites.Add(sitesColl)
+        For Each site In My.Settings.ALLOW_POPUP_SITES
+            listSites.Add(site)
         Next
 
         Dim ap As New AllowPopup
@@ -321,12 +321,12 @@ Public Class GeneralSetupForm
     Private Sub checkBrowserCompatibility()
         Dim setCompati As SetBrowserCompatibility
         Dim msg As String
-        Dim sitesColl As String
+        Dim site As String
         Dim listSites As New List(Of String)
         ' This follows the same copy-then-check pattern as the trusted and pop-up site lists, with
         ' the same empty-list behaviour.
-        For Each sitesColl In My.Settings.BROWSER_COMPATI_SITES
-            listSites.Add(sitesColl)
+        For Each site In My.Settings.BROWSER_COMPATI_SITES
+            listSites.Add(site)
         Next
 
         setCompati = New SetBrowserCompatibility()

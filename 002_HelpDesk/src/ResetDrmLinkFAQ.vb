@@ -70,12 +70,12 @@ Public Class ResetDrmLinkFAQ
             Return
         End If
 
-        Dim pとりー = Process.Start(My.Settings.IE_EXE, My.Settings.URL_RESETDRM)
+        Dim proc = Process.Start(My.Settings.IE_EXE, My.Settings.URL_RESETDRM)
 
 
         ' Process.Start returns Nothing when no new process is started. That counts as Cancel, but
         ' the info message below still shows.
-        If pとりー Is Nothing Then
+        If proc Is Nothing Then
             isExecuted = False
             faqResult = Windows.Forms.DialogResult.Cancel
         Else

@@ -69,11 +69,11 @@ Public Class SecCompUpgradeFAQ
             Return
         End If
 
-        Dim pとりー = Process.Start(My.Settings.IE_EXE, My.Settings.SEC_UPGRADE_URL)
+        Dim proc = Process.Start(My.Settings.IE_EXE, My.Settings.SEC_UPGRADE_URL)
 
         ' Nothing from Process.Start means no new process. That is treated as Cancel, and the info
         ' message is shown either way.
-        If pとりー Is Nothing Then
+        If proc Is Nothing Then
             isExecuted = False
             faqResult = Windows.Forms.DialogResult.Cancel
         Else

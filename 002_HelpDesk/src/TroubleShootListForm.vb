@@ -82,7 +82,7 @@ Public NotInheritable Class TroubleShootListForm
         Me.Hide()
     End Sub
 
-    Private Sub ScenarioListForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub TroubleShootListForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim xmlPath As String
 
 
