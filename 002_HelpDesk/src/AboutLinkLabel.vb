@@ -24,7 +24,7 @@ Public Class AboutLinkLabel
 
             If value IsNot Nothing AndAlso value.Length > 0 Then
                 ' Removes every "(※" and all trailing ")": "(※DRMとは？)" stores "DRMとは？".
-                value = value.Replace("(※", String.Empty).TrimEnd(Char.Parse(")"))
+                value = value.Replace("(※", String.Empty).TrimEnd(")"c)
             End If
             Me._text = value
 

@@ -31,9 +31,8 @@ Public Class AdobeReaderForm
             Return
         End If
 
-        Dim p As Process
         ' Opens the download page with the configured browser executable and URL from settings.
-        p = Process.Start(My.Settings.IE_EXE, My.Settings.URL_ADOBE_READER_DL)
+        Process.Start(My.Settings.IE_EXE, My.Settings.URL_ADOBE_READER_DL)
 
         ' Shown once Start returns, not after any download finishes.
         MessageBox.Show(Messages.I_OPEN_DL_PAGE, My.Application.Info.Title, _

@@ -36,10 +36,8 @@ Public Class DataViewForm
 
         outputText += "メモリー搭載容量：" & EnvInfo.Instance.Memory.PhysicalMemAmountStr & Environment.NewLine
 
-        ' MajorVersionStr is reached through VersionCheck, so IE must hold that type or CType
-        ' throws an InvalidCastException.
         outputText += "Internet Explorerのバージョン：" &
-            CType(EnvInfo.Instance.IE, VersionCheck).MajorVersionStr & Environment.NewLine
+            EnvInfo.Instance.IE.MajorVersionStr & Environment.NewLine
 
         '空行作成。
         outputText += Environment.NewLine

@@ -172,14 +172,14 @@ Public Class MainForm
         Dim marginSize As UInt64
 
         If EnvInfo.Instance.OS.IsAfterWin7 Then
-            ' The memory settings are in megabytes and 1048576 is 1024 × 1024 bytes, so a setting
+            ' The memory settings are in megabytes and MEGA_BYTE is 1024 × 1024 bytes, so a setting
             ' of 2048 becomes 2,147,483,648 bytes. Windows 7 or later uses the AFTER_VISTA value,
             ' any older OS the BEFORE_VISTA value.
-            requiredSize = My.Settings.REQUIRED_MEMORY_AFTER_VISTA * 1048576UL
+            requiredSize = My.Settings.REQUIRED_MEMORY_AFTER_VISTA * DataDeviceCheck.MEGA_BYTE
         Else
-            requiredSize = My.Settings.REQUIRED_MEMORY_BEFORE_VISTA * 1048576UL
+            requiredSize = My.Settings.REQUIRED_MEMORY_BEFORE_VISTA * DataDeviceCheck.MEGA_BYTE
         End If
-        marginSize = My.Settings.REQUIRED_MEMORY_MARGIN * 1048576UL
+        marginSize = My.Settings.REQUIRED_MEMORY_MARGIN * DataDeviceCheck.MEGA_BYTE
         Me.memLabel.Text = EnvInfo.Instance.Memory.PhysicalMemAmountStr
         ' PhysicalMemAmountStr is display text only. The decision uses the byte values computed
         ' above.

@@ -69,16 +69,16 @@ Public Class Prerequisite
         Next
 
         ''信頼済みサイトの登録・強制チェックとファイアウォール開放
-        Dim libTurstSites As New LibPosEnv.TrustSites()
+        Dim libTrustSites As New LibPosEnv.TrustSites()
 
         ''参照サイトをList化
-        libTurstSites.AddToTrustedList(arrtrustSites)
+        libTrustSites.AddToTrustedList(arrtrustSites)
 
         ''必ずhttpsチェックをはずす
-        libTurstSites.unCheckHttpsRequired()
+        libTrustSites.unCheckHttpsRequired()
 
         ''セキュリティレベルを下げる
-        libTurstSites.SetSecurityLevelLowAtTrustedSites()
+        libTrustSites.SetSecurityLevelLowAtTrustedSites()
 
         ''保護モード設定
         Dim libProtectMode As New LibPosEnv.ProtectMode()
@@ -139,9 +139,8 @@ Public Class Prerequisite
     ''' </summary>
     Private Sub setBrowserAddOn()
         Dim libBrowserAddOn As New LibPosEnv.SetBrowserAddOn()
-        Dim libBrowserAddOnEnable As LibPosEnv.SetBrowserAddOn = libBrowserAddOn
         Dim resultMsg As String = String.Empty
-        libBrowserAddOnEnable.SetBrowserAddOnEnable(resultMsg)
+        libBrowserAddOn.SetBrowserAddOnEnable(resultMsg)
     End Sub
 
     ''' <summary>
@@ -149,9 +148,8 @@ Public Class Prerequisite
     ''' </summary>
     Private Sub setBrowserLanguage()
         Dim libSetBrowserLanguage As New LibPosEnv.SetBrowserLanguage()
-        Dim libBrowserLanguageJp As LibPosEnv.SetBrowserLanguage = libSetBrowserLanguage
         Dim resultMsg As String = String.Empty
-        libBrowserLanguageJp.SetBrowserLanguageJp(resultMsg)
+        libSetBrowserLanguage.SetBrowserLanguageJp(resultMsg)
     End Sub
 
     ''' <summary>
@@ -159,9 +157,8 @@ Public Class Prerequisite
     ''' </summary>
     Private Sub setEncodeAutoDetect()
         Dim libSetBrowserEncodeAuto As New LibPosEnv.SetBrowserEncodeAuto()
-        Dim libEncodeAutoDetect As LibPosEnv.SetBrowserEncodeAuto = libSetBrowserEncodeAuto
         Dim resultMsg As String = String.Empty
-        libEncodeAutoDetect.SetBrowserEncodeAutoDetect(resultMsg)
+        libSetBrowserEncodeAuto.SetBrowserEncodeAutoDetect(resultMsg)
     End Sub
 
 
@@ -174,9 +171,9 @@ Public Class Prerequisite
         '   App名
         Dim appName As String = My.Application.Info.Title
         '   Executableのフルパス
-        Dim execut As String = Assembly.GetEntryAssembly().Location  ' ".exe"を含む
+        Dim exePath As String = Assembly.GetEntryAssembly().Location  ' ".exe"を含む
         '   FW例外設定登録
-        libFWAuth.AuthorizeProgram(appName, execut)
+        libFWAuth.AuthorizeProgram(appName, exePath)
     End Sub
 
 End Class

@@ -133,7 +133,7 @@ Public Class TroubleShootBase
 
     Private Sub descriptionText_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles descriptionText.LinkClicked
         ' The link text is passed unchanged as the browser's argument.
-        Dim p As Process = Process.Start(My.Settings.IE_EXE, e.LinkText)
+        Process.Start(My.Settings.IE_EXE, e.LinkText)
     End Sub
 
     ''' <summary>
