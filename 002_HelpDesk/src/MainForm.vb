@@ -191,8 +191,8 @@ Public Class MainForm
         Me.hddSpaceLabel.Text = EnvInfo.Instance.HDD.GetFreeSpaceStr(My.Settings.HDD_DRIVE_LETTER)
         ' The drive settings are in megabytes, like the memory settings, and are converted to bytes.
         Me.IsHddOK = EnvInfo.Instance.HDD.IsOK(My.Settings.HDD_DRIVE_LETTER, _
-                                                   My.Settings.REQUIRED_HDD_SPACE * 1048576L, _
-                                                   My.Settings.REQUIRED_HDD_SPACE_MARGIN * 1048576L)
+                                                   My.Settings.REQUIRED_HDD_SPACE * CLng(DataDeviceCheck.MEGA_BYTE), _
+                                                   My.Settings.REQUIRED_HDD_SPACE_MARGIN * CLng(DataDeviceCheck.MEGA_BYTE))
     End Sub
 
     Private Sub checkIE()
